@@ -169,7 +169,8 @@ Public Class Start
     ''' Reads what has arrived and handles each telegram ended by CR or LF.
     ''' </summary>
     Public Sub check_for_Chr()
-        If Not SerialPort.IsOpen Then Exit Sub
+        ' ReadExisting waits for a byte when none has arrived.
+        If Not SerialPort.IsOpen OrElse SerialPort.BytesToRead = 0 Then Exit Sub
         received &= SerialPort.ReadExisting()
         Dim telegram_end As Integer = received.IndexOfAny(New Char() {ControlChars.Cr, ControlChars.Lf})
         While telegram_end >= 0

@@ -39,7 +39,8 @@ Module Program
         Dim line As String = ""
         Dim next_round As Date = Now
         Do
-            For Each ch As Char In port.ReadExisting()
+            ' ReadExisting waits for a byte when none has arrived.
+            For Each ch As Char In If(port.BytesToRead > 0, port.ReadExisting(), "")
                 If ch = ControlChars.Cr Or ch = ControlChars.Lf Then
                     If line <> "" Then handle_line(line)
                     line = ""

@@ -5,6 +5,7 @@
 Module UI
     Private ReadOnly work As New System.Collections.Concurrent.BlockingCollection(Of Action)
     Private worker As Threading.Thread
+    Private ReadOnly watches As New List(Of Timer)
 
     Public Sub Run(ByVal body As Action)
         SyncLock work
@@ -26,6 +27,8 @@ Module UI
                      Catch ex As Exception
                          failure = ex
                      Finally
+                         watches.ForEach(Sub(watch) watch.Dispose())
+                         watches.Clear()
                          Forms.Start = Nothing
                          Forms.Services = Nothing
                          Forms.SPDdevices = Nothing
@@ -45,6 +48,7 @@ Module UI
     ''' </summary>
     Public Sub [When](ByVal condition As Func(Of Boolean), ByVal act As Action)
         Dim watch As New Timer With {.Interval = 50}
+        watches.Add(watch)
         AddHandler watch.Tick, Sub()
                                    If condition() Then
                                        watch.Stop()
