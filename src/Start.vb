@@ -40,7 +40,7 @@ Public Class Start
     Private polling As Boolean
     Private id_T() As System.Windows.Forms.TextBox
     Private address_B(14) As System.Windows.Forms.Button
-    Private state_L(14) As System.Windows.Forms.Label
+    Friend state_L(14) As System.Windows.Forms.Label
     ' Row of the module that the master is polling, -1 when none.
     Private display_row As Integer = -1
     Private display_error As Boolean
