@@ -82,8 +82,7 @@ Public Class ServiceModeTests
                        Assert.False(main.service_mode)
                        Assert.False(console.Visible)
                        Assert.True(main.Visible)
-                       Assert.True(UI.WaitFor(Function() main.state_L(1).Text = "!!"))
-                       Assert.Equal("OK", main.state_L(0).Text)
+                       Assert.True(UI.WaitFor(Function() main.state_L(1).Text = "!!" And main.state_L(0).Text = "OK"))
                    End Using
                End Sub)
     End Sub
@@ -127,9 +126,9 @@ Public Class ServiceModeTests
                    Using bus As New Bus("3:PP", "7:PpP")
                        Dim main As Start = UI.Online(bus)
                        bus.Master()
-                       Assert.True(UI.WaitFor(Function() main.state_L(6).Text = "!!"))
+                       ' Polled rows show ">" on orange until their round ends.
+                       Assert.True(UI.WaitFor(Function() main.state_L(6).Text = "!!" And main.state_L(2).Text = "OK"))
                        Assert.Equal(Color.Red, main.state_L(6).BackColor)
-                       Assert.Equal("OK", main.state_L(2).Text)
                        Assert.Equal(Color.Lime, main.state_L(2).BackColor)
                        Assert.Equal("", main.state_L(0).Text)
                        main.reset_display()
