@@ -44,6 +44,8 @@ Public Class Start
     ' Row of the module that the master is polling, -1 when none.
     Private display_row As Integer = -1
     Private display_error As Boolean
+    ' The prompt that title_T shows until a system description is typed.
+    Private title_prompt As String = ""
 
     Private Sub Start_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         id_T = New System.Windows.Forms.TextBox() {id1_T, id2_T, id3_T, id4_T, id5_T, id6_t, id7_T, id8_T, id9_T, id10_T, id11_T, id12_T, id13_T, id14_T, id15_T}
@@ -55,7 +57,6 @@ Public Class Start
             Controls.Add(state_L(i))
         Next
         comport_CB.Items.AddRange(System.IO.Ports.SerialPort.GetPortNames())
-        title_T.Text = languages.title_T(selected_language, 0)
         reset_display()
         load_languages()
     End Sub
@@ -74,6 +75,8 @@ Public Class Start
         online_B.Text = languages.online_B(selected_language, If(SerialPort.IsOpen, 1, 0))
         busaddress_L.Text = languages.busaddress_L(selected_language, 0)
         status_L.Text = languages.status_L(selected_language, 0)
+        If title_T.Text = title_prompt Then title_T.Text = languages.title_T(selected_language, 0)
+        title_prompt = languages.title_T(selected_language, 0)
         ToolTip1.SetToolTip(online_B, online_tooltip(selected_language, 0))
         ToolTip1.SetToolTip(comport_CB, man_com_tooltip(selected_language, 0))
         ToolTip1.SetToolTip(title_T, title_tooltip(selected_language, 0))

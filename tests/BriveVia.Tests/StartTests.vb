@@ -129,6 +129,7 @@ Public Class StartTests
                        Assert.Equal("Select COM port", main.comport_L.Text)
                        Assert.Equal("Online", main.online_B.Text)
                        Assert.Equal("English", main.languages_menu.Text)
+                       Assert.Equal("Enter system description", main.title_T.Text)
                        Assert.Equal("SPD type", spds.data.Columns(1).HeaderText)
                        Assert.Equal("SPD information", spds.Text)
                        Dim console As Services = UI.OpenConsole(bus)
