@@ -37,6 +37,7 @@ Public Class Start
     Const no_telegram_time As Integer = 30
     Const check_no_master_time As Integer = 90
     Private received As String = ""
+    Private ReadOnly telegram_ends() As Char = {ControlChars.Cr, ControlChars.Lf}
     Private polling As Boolean
     Private id_T() As System.Windows.Forms.TextBox
     Private address_B(14) As System.Windows.Forms.Button
@@ -175,12 +176,12 @@ Public Class Start
         ' ReadExisting waits for a byte when none has arrived.
         If Not SerialPort.IsOpen OrElse SerialPort.BytesToRead = 0 Then Exit Sub
         received &= SerialPort.ReadExisting()
-        Dim telegram_end As Integer = received.IndexOfAny(New Char() {ControlChars.Cr, ControlChars.Lf})
+        Dim telegram_end As Integer = received.IndexOfAny(telegram_ends)
         While telegram_end >= 0
             Dim telegram As String = received.Substring(0, telegram_end)
             received = received.Substring(telegram_end + 1)
             If telegram <> "" Then handle_telegram(telegram)
-            telegram_end = received.IndexOfAny(New Char() {ControlChars.Cr, ControlChars.Lf})
+            telegram_end = received.IndexOfAny(telegram_ends)
         End While
     End Sub
 

@@ -89,8 +89,9 @@ Module Program
             pending_frame = ""
             Exit Sub
         End If
-        If line.Length < 5 OrElse Not modules.ContainsKey(Val(line.Substring(2, 2))) Then Exit Sub
+        If line.Length < 5 Then Exit Sub
         Dim address As Integer = Val(line.Substring(2, 2))
+        If Not modules.ContainsKey(address) Then Exit Sub
         Dim spds As Integer = modules(address).programmed.Length
         Select Case line(4)
             Case "H"c
