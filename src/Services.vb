@@ -858,7 +858,8 @@ Public Class Services
 
     ''' <summary>
     ''' The SPD number is capped by the count stored for the address. With 4 SPDs, choosing SPD 6
-    ''' resets the choice and shows "Max. SPD =  4", with two spaces because of Str.
+    ''' resets the choice and shows "Max. SPD =  4", with two spaces because of Str. A program-all
+    ''' run is not capped here: continue_B_Click bounds its steps, up to 10 for an unknown count.
     ''' </summary>
     Private Sub parameter_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles parameter_CB.SelectedIndexChanged
         If parameter_CB.SelectedIndex <> 0 Then
@@ -868,7 +869,7 @@ Public Class Services
                 help_T.AppendText(languages.set_busaddress_text(languages.selected_language, 0))
             Else
                 help_T.Clear()
-                If parameter_CB.SelectedIndex > Start.SPD_count(Val(busaddress_index - 1)) Then
+                If Not Start.program_all And parameter_CB.SelectedIndex > Start.SPD_count(Val(busaddress_index - 1)) Then
                     parameter_CB.SelectedIndex = 0
                     help_T.Clear()
                     help_T.AppendText("Max. SPD = " & Str(Start.SPD_count(Val(busaddress_index - 1))))
