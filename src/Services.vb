@@ -602,7 +602,7 @@ Public Class Services
                 ' The stored count is cleared before the request. Until the reply arrives,
                 ' parameter checks see 0 and refuse every SPD number. Index 1 maps to
                 ' SPD_count(0).
-                Start.SPD_count(Val(busaddress_index) - 1) = 0
+                Start.SPD_count(busaddress_index - 1) = 0
                 Start.SPD_busaddress_requested = busAddress_CB.SelectedItem
                 Start.SPD_count_requested = True
                 Start.command_supervision_start = Timer
@@ -869,10 +869,10 @@ Public Class Services
                 help_T.AppendText(languages.set_busaddress_text(languages.selected_language, 0))
             Else
                 help_T.Clear()
-                If Not Start.program_all And parameter_CB.SelectedIndex > Start.SPD_count(Val(busaddress_index - 1)) Then
+                If Not Start.program_all And parameter_CB.SelectedIndex > Start.SPD_count(busaddress_index - 1) Then
                     parameter_CB.SelectedIndex = 0
                     help_T.Clear()
-                    help_T.AppendText("Max. SPD = " & Str(Start.SPD_count(Val(busaddress_index - 1))))
+                    help_T.AppendText("Max. SPD = " & Str(Start.SPD_count(busaddress_index - 1)))
                 End If
             End If
         End If
