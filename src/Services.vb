@@ -575,7 +575,7 @@ Public Class Services
                 Case 5
                     comment_T.Text = Start.id5_T.Text
                 Case 6
-                    comment_T.Text = Start.id6_t.Text
+                    comment_T.Text = Start.id6_T.Text
                 Case 7
                     comment_T.Text = Start.id7_T.Text
                 Case 8

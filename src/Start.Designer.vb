@@ -47,7 +47,7 @@ Partial Class Start
         Me.id3_T = New System.Windows.Forms.TextBox()
         Me.id4_T = New System.Windows.Forms.TextBox()
         Me.id5_T = New System.Windows.Forms.TextBox()
-        Me.id6_t = New System.Windows.Forms.TextBox()
+        Me.id6_T = New System.Windows.Forms.TextBox()
         Me.id7_T = New System.Windows.Forms.TextBox()
         Me.id8_T = New System.Windows.Forms.TextBox()
         Me.id9_T = New System.Windows.Forms.TextBox()
@@ -203,12 +203,12 @@ Partial Class Start
         Me.id5_T.Size = New System.Drawing.Size(380, 20)
         Me.id5_T.TabIndex = 9
         '
-        'id6_t
+        'id6_T
         '
-        Me.id6_t.Location = New System.Drawing.Point(70, 256)
-        Me.id6_t.Name = "id6_t"
-        Me.id6_t.Size = New System.Drawing.Size(380, 20)
-        Me.id6_t.TabIndex = 10
+        Me.id6_T.Location = New System.Drawing.Point(70, 256)
+        Me.id6_T.Name = "id6_T"
+        Me.id6_T.Size = New System.Drawing.Size(380, 20)
+        Me.id6_T.TabIndex = 10
         '
         'id7_T
         '
@@ -296,7 +296,7 @@ Partial Class Start
         Me.Controls.Add(Me.id9_T)
         Me.Controls.Add(Me.id8_T)
         Me.Controls.Add(Me.id7_T)
-        Me.Controls.Add(Me.id6_t)
+        Me.Controls.Add(Me.id6_T)
         Me.Controls.Add(Me.id5_T)
         Me.Controls.Add(Me.id4_T)
         Me.Controls.Add(Me.id3_T)
@@ -344,7 +344,7 @@ Partial Class Start
     Friend WithEvents id3_T As System.Windows.Forms.TextBox
     Friend WithEvents id4_T As System.Windows.Forms.TextBox
     Friend WithEvents id5_T As System.Windows.Forms.TextBox
-    Friend WithEvents id6_t As System.Windows.Forms.TextBox
+    Friend WithEvents id6_T As System.Windows.Forms.TextBox
     Friend WithEvents id7_T As System.Windows.Forms.TextBox
     Friend WithEvents id8_T As System.Windows.Forms.TextBox
     Friend WithEvents id9_T As System.Windows.Forms.TextBox

@@ -49,7 +49,7 @@ Public Class Start
     Private title_prompt As String = ""
 
     Private Sub Start_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        id_T = New System.Windows.Forms.TextBox() {id1_T, id2_T, id3_T, id4_T, id5_T, id6_t, id7_T, id8_T, id9_T, id10_T, id11_T, id12_T, id13_T, id14_T, id15_T}
+        id_T = New System.Windows.Forms.TextBox() {id1_T, id2_T, id3_T, id4_T, id5_T, id6_T, id7_T, id8_T, id9_T, id10_T, id11_T, id12_T, id13_T, id14_T, id15_T}
         For i As Integer = 0 To 14
             address_B(i) = New System.Windows.Forms.Button With {.Text = Format(i + 1, "00"), .Tag = i + 1, .Location = New Point(20, id_T(i).Top - 1), .Size = New Size(40, 22)}
             state_L(i) = New System.Windows.Forms.Label With {.Location = New Point(id_T(i).Right + 10, id_T(i).Top), .Size = New Size(80, 20), .TextAlign = ContentAlignment.MiddleCenter, .BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle}
