@@ -1,5 +1,4 @@
 Public Class SPDdevices
-    Dim my_green As New Color
     Private Sub close_B_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles close_B.Click
         Dim answer As DialogResult
 
@@ -11,15 +10,13 @@ Public Class SPDdevices
                 ' reset to locked first.
                 enter_data()
                 data.ReadOnly = True
-                my_green = Color.FromArgb(0, 192, 0)
-                change_B.BackColor = my_green
+                change_B.BackColor = Color.FromArgb(0, 192, 0)
                 change_B.Text = languages.change_B(selected_language, 0)
                 Me.Hide()
 
             Case DialogResult.No
                 data.ReadOnly = True
-                my_green = Color.FromArgb(0, 192, 0)
-                change_B.BackColor = my_green
+                change_B.BackColor = Color.FromArgb(0, 192, 0)
                 change_B.Text = languages.change_B(selected_language, 0)
                 Me.Hide()
 
@@ -75,8 +72,7 @@ Public Class SPDdevices
         Else
             data.ReadOnly = True
             enter_data()
-            my_green = Color.FromArgb(0, 192, 0)
-            change_B.BackColor = my_green
+            change_B.BackColor = Color.FromArgb(0, 192, 0)
             change_B.Text = languages.change_B(selected_language, 0)
             ToolTip3.SetToolTip(change_B, change_tooltip(selected_language, 0))
         End If
